@@ -5,10 +5,8 @@ Public Class FrmSignDisplayTests
         CloseAll()
     End Sub
 
-    ' Signs, then passes the signature with key data "key" and both modes 2.
+    ' Passes the signature with key data "key" and both modes 2.
     Private Function PassSignature(ByVal form As frmSign) As frmSignDisplay
-        form.cmdStart.PerformClick()
-        Pen(form.AxSigPlus1, New Point(14, 8), New Point(56, 32))
         form.txtEncrypt.Text = "key"
         form.rdoEncrypt2.Checked = True
         form.rdoCompress2.Checked = True
@@ -18,7 +16,7 @@ Public Class FrmSignDisplayTests
 
     <Fact>
     Public Sub PassSignature_KeepsItInSignVarsAndOpensTheDisplay()
-        Dim form = ShownSignForm()
+        Dim form = SignedForm()
         Dim display = PassSignature(form)
         Assert.Equal({"key", "2", "2"}, {SignVars.strEncData, CStr(SignVars.intCompressionMode), CStr(SignVars.intEncryptionMode)})
         Assert.NotEqual(Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("100,50 400,200")), SignVars.strSignature)
@@ -42,14 +40,14 @@ Public Class FrmSignDisplayTests
 
     <Fact>
     Public Sub LoadSignature_ShowsThePassedSignature()
-        Dim display = PassSignature(ShownSignForm())
+        Dim display = PassSignature(SignedForm())
         display.cmdSetSig.PerformClick()
         Assert.Equal("100,50 400,200", SigText(display.AxSigPlus1))
     End Sub
 
     <Fact>
     Public Sub GoBack_ClearsHidesAndOpensANewMainWindow()
-        Dim form = ShownSignForm()
+        Dim form = SignedForm()
         Dim display = PassSignature(form)
         display.cmdSetSig.PerformClick()
         display.cmdBack.PerformClick()

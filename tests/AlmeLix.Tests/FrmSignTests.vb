@@ -34,19 +34,15 @@ Public Class FrmSignTests
 
     <Fact>
     Public Sub Clear_EmptiesThePad()
-        Dim form = ShownSignForm()
-        form.cmdStart.PerformClick()
-        Pen(form.AxSigPlus1, New Point(14, 8), New Point(56, 32))
+        Dim form = SignedForm()
         form.cmdClear.PerformClick()
         Assert.Equal("", SigText(form.AxSigPlus1))
     End Sub
 
     <Fact>
     Public Sub SaveSigFile_ThenLoadSigFile_BringsTheSignatureBack()
-        Dim form = ShownSignForm()
+        Dim form = SignedForm()
         Dim file = Path.Combine(TempDir, "saved.SIG")
-        form.cmdStart.PerformClick()
-        Pen(form.AxSigPlus1, New Point(14, 8), New Point(56, 32))
         AnswerDialog(file)
         form.cmdSave.PerformClick()
         Assert.Equal("100,50 400,200", IO.File.ReadAllText(file))
@@ -59,9 +55,7 @@ Public Class FrmSignTests
 
     <Fact>
     Public Sub SaveSigFile_AndLoadSigFile_CancelledChangeNothing()
-        Dim form = ShownSignForm()
-        form.cmdStart.PerformClick()
-        Pen(form.AxSigPlus1, New Point(14, 8), New Point(56, 32))
+        Dim form = SignedForm()
         Dim before = Directory.GetFiles(TempDir).Length
         AnswerDialog(Nothing)
         form.cmdSave.PerformClick()
@@ -74,10 +68,8 @@ Public Class FrmSignTests
 
     <Fact>
     Public Sub SaveImage_WritesTheChosenFormatAndTurnsThePadBackOn()
-        Dim form = ShownSignForm()
+        Dim form = SignedForm()
         Dim file = Path.Combine(TempDir, "sig.jpg")
-        form.cmdStart.PerformClick()
-        Pen(form.AxSigPlus1, New Point(14, 8), New Point(56, 32), New Point(140, 52))
         AnswerDialog(file)
         form.cmdImage.PerformClick()
         Using image = Drawing.Image.FromFile(file)

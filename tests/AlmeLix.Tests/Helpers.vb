@@ -13,6 +13,14 @@ Module Helpers
         Return form
     End Function
 
+    ' A shown frmSign on which the pad holds the stroke "100,50 400,200" in its logical coordinates.
+    Public Function SignedForm() As frmSign
+        Dim form = ShownSignForm()
+        form.cmdStart.PerformClick()
+        Pen(form.AxSigPlus1, New Point(14, 8), New Point(56, 32))
+        Return form
+    End Function
+
     Public Sub CloseAll()
         For Each form In Application.OpenForms.Cast(Of Form)().ToList()
             form.Dispose()
