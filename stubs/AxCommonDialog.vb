@@ -26,8 +26,8 @@ Namespace AxMSComDlg
             ShowFileDialog(New OpenFileDialog())
         End Sub
 
-        ' On OK takes the chosen path; on Cancel leaves FileName and FileTitle as they were and,
-        ' with CancelError set, raises an error for the caller's error handler.
+        ' On OK takes the chosen path and file type; on Cancel leaves FileName and FileTitle as they
+        ' were and, with CancelError set, raises an error for the caller's error handler.
         Private Sub ShowFileDialog(ByVal dialog As FileDialog)
             Using dialog
                 ' Windows Forms refuses a filter that ends in a blank pair, as frmSign's image
@@ -37,6 +37,7 @@ Namespace AxMSComDlg
                 If dialog.ShowDialog() = DialogResult.OK Then
                     FileName = dialog.FileName
                     FileTitle = Path.GetFileName(dialog.FileName)
+                    FilterIndex = dialog.FilterIndex
                 ElseIf CancelError Then
                     Throw New OperationCanceledException("Cancel was selected.")
                 End If

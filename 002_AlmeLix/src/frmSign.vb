@@ -64,7 +64,7 @@ Public Class frmSign
         If AxCommonDialog1.FileName = "" Then
             Exit Sub
         Else
-            AxSigPlus1.ExportSigFile(AxCommonDialog1.FileName)
+            If Not AxSigPlus1.ExportSigFile(AxCommonDialog1.FileName) Then MsgBox("Could not write " & AxCommonDialog1.FileName)
         End If
         Exit Sub
 
@@ -89,6 +89,7 @@ ErrHandler:
     End Sub
 
     Private Sub cmdImage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdImage.Click
+        Dim strTitle As String
         On Error GoTo ErrHandler
 
         AxSigPlus1.TabletState = 0
@@ -96,19 +97,24 @@ ErrHandler:
         AxSigPlus1.ImageYSize = 350
         AxSigPlus1.ImagePenWidth = 11
         AxSigPlus1.JustifyMode = 5
+        ' With CancelError set, pressing Cancel raises an error, so no earlier name is written again.
+        AxCommonDialog1.CancelError = True
         AxCommonDialog1.Filter = "Bitmap (*.bmp)|*.bmp|JPG (*.jpg)|*.jpg|TIF (*.tif)|*.tif|WMF (*.wmf)|*.wmf|EMF (*.emf)|*.emf| "
         AxCommonDialog1.FilterIndex = 1
         AxCommonDialog1.ShowSave()
 
-        ' Takes the last three characters of the chosen name, so "sig.jpg" yields "jpg" and format
-        ' 4. A cancelled or very short name makes Mid fail, which ends in ErrHandler with the
-        ' tablet still off.
-        AxSigPlus1.ImageFileFormat = GetFileFormat(Mid(AxCommonDialog1.FileTitle, Len(AxCommonDialog1.FileTitle) - 2, 3))
+        ' Takes the extension of the chosen name, so "sig.jpg" yields "jpg" and format 4; a name
+        ' without one takes the chosen file type's.
+        strTitle = AxCommonDialog1.FileTitle
+        If InStr(strTitle, ".") = 0 Then strTitle = Split(AxCommonDialog1.Filter, "|")(AxCommonDialog1.FilterIndex * 2 - 1)
+        AxSigPlus1.ImageFileFormat = GetFileFormat(Mid(strTitle, InStrRev(strTitle, ".") + 1))
 
-        AxSigPlus1.WriteImageFile(AxCommonDialog1.FileName)
+        If Not AxSigPlus1.WriteImageFile(AxCommonDialog1.FileName) Then MsgBox("Could not write " & AxCommonDialog1.FileName)
         AxSigPlus1.TabletState = 1
         Exit Sub
 ErrHandler:
+        ' Cancel ends here; the tablet is turned back on as after a save.
+        AxSigPlus1.TabletState = 1
         Exit Sub
 
     End Sub

@@ -80,12 +80,28 @@ Public Class FrmSignTests
     End Sub
 
     <Fact>
-    Public Sub SaveImage_Cancelled_EndsWithThePadOff()
-        Dim form = ShownSignForm()
-        form.cmdStart.PerformClick()
+    Public Sub SaveImage_Cancelled_KeepsTheLastImageAndTurnsThePadBackOn()
+        Dim form = SignedForm()
+        Dim file = Path.Combine(TempDir, "last.bmp")
+        AnswerDialog(file)
+        form.cmdImage.PerformClick()
+        Dim saved = IO.File.ReadAllBytes(file)
+        form.cmdClear.PerformClick()
         AnswerDialog(Nothing)
         form.cmdImage.PerformClick()
-        Assert.Equal(0, form.AxSigPlus1.TabletState)
+        Assert.Equal(saved, IO.File.ReadAllBytes(file))
+        Assert.Equal(1, form.AxSigPlus1.TabletState)
+    End Sub
+
+    <Fact>
+    Public Sub SaveSigFile_AndSaveImage_FailedWritesSaySo()
+        Dim form = SignedForm()
+        Dim answers = AnswerDialog("/proc/sig.SIG", "")
+        form.cmdSave.PerformClick()
+        Assert.Empty(answers)
+        answers = AnswerDialog("/proc/sig.bmp", "")
+        form.cmdImage.PerformClick()
+        Assert.Empty(answers)
     End Sub
 
     <Fact>
