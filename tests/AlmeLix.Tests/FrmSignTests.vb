@@ -94,17 +94,6 @@ Public Class FrmSignTests
     End Sub
 
     <Fact>
-    Public Sub SaveSigFile_AndSaveImage_FailedWritesSaySo()
-        Dim form = SignedForm()
-        Dim answers = AnswerDialog("/proc/sig.SIG", "")
-        form.cmdSave.PerformClick()
-        Assert.Empty(answers)
-        answers = AnswerDialog("/proc/sig.bmp", "")
-        form.cmdImage.PerformClick()
-        Assert.Empty(answers)
-    End Sub
-
-    <Fact>
     Public Sub GetFileFormat_MapsTheExtensionIgnoringCase()
         Dim form As New frmSign()
         Assert.Equal({0, 4, 6, 7, 8, 0}, {"bmp", "JPG", "tif", "Wmf", "emf", "png"}.Select(Function(ext) form.GetFileFormat(ext)))

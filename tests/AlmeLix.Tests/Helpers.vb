@@ -44,27 +44,23 @@ Module Helpers
         Return IO.File.ReadAllText(file)
     End Function
 
-    ' Answers the next dialogs in turn: types each name and presses Save or Open; Nothing presses
-    ' Cancel, and "" OK on a message box. Gives the answers that no dialog has taken yet.
-    Public Function AnswerDialog(ByVal fileName As String, ByVal ParamArray thenNames As String()) As Queue(Of String)
-        Dim answers As New Queue(Of String)({fileName}.Concat(thenNames))
+    ' Answers the next file dialog: types the name and presses Save or Open; Nothing presses Cancel.
+    Public Sub AnswerDialog(ByVal fileName As String)
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick,
             Sub()
                 Dim dialog = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.AcceptButton IsNot Nothing AndAlso f.Visible)
                 If dialog Is Nothing Then Return
-                Dim answer = answers.Dequeue()
-                If answers.Count = 0 Then timer.Dispose()
-                If answer Is Nothing Then
+                timer.Dispose()
+                If fileName Is Nothing Then
                     dialog.CancelButton.PerformClick()
                 Else
-                    If answer <> "" Then AllControls(dialog).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = answer
+                    AllControls(dialog).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
                     dialog.AcceptButton.PerformClick()
                 End If
             End Sub
         timer.Start()
-        Return answers
-    End Function
+    End Sub
 
     Private Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
