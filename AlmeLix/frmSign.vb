@@ -14,24 +14,24 @@ Public Class frmSign
     End Sub
 
     Private Sub frmSign_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim iRatio, ixSize, iySize, iHSize, iHeight As Integer
+        Dim iWidth, ixSize, iySize, iHSize, iHeight As Integer
 
         iHeight = AxSigPlus1.Height
-        iRatio = AxSigPlus1.Width
+        iWidth = AxSigPlus1.Width
         ixSize = AxSigPlus1.TabletLogicalXSize
         iySize = AxSigPlus1.TabletLogicalYSize
         ' Scales the pad height to the tablet's aspect ratio, e.g. width 280 with a 2000 x 650
         ' logical tablet gives 280 * 650 / 2000 = 91. A zero TabletLogicalXSize makes the result
         ' unconvertible to Integer and raises an error.
-        iHSize = iRatio * iySize / ixSize
+        iHSize = iWidth * iySize / ixSize
         ' The layout only grows, never shrinks, when the tablet is taller in proportion than the
         ' control.
         If iHSize > iHeight Then
             iHeight = AxSigPlus1.Height()
-            iRatio = AxSigPlus1.Width()
+            iWidth = AxSigPlus1.Width()
             ixSize = AxSigPlus1.TabletLogicalXSize
             iySize = AxSigPlus1.TabletLogicalYSize
-            iHSize = iRatio * iySize / ixSize
+            iHSize = iWidth * iySize / ixSize
 
             ' 130 leaves room below the pad for the two button rows, placed 15 and 55 pixels under
             ' it.
