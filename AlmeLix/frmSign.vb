@@ -122,10 +122,7 @@ ErrHandler:
     ''' The match ignores case; any unknown extension falls back to 0, the bitmap format.
     ''' </summary>
     Public Function GetFileFormat(ByVal strFileType As String) As Integer
-        Dim strFileTmp As String
-
-        strFileTmp = LCase(strFileType)
-        Select Case strFileTmp
+        Select Case LCase(strFileType)
             Case "bmp"
                 Return 0
             Case "jpg"
