@@ -155,8 +155,6 @@ ErrHandler:
     End Sub
 
     Private Sub cmdSigString_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSigString.Click
-        Dim Source As Boolean
-        Source = True
         AxSigPlus1.TabletState = 0
         ' Key data must be given between AutoKeyStart and AutoKeyFinish, before SigString is read.
         AxSigPlus1.AutoKeyStart()                          ' Signature Escrow function
@@ -166,15 +164,15 @@ ErrHandler:
         SignVars.strEncData = txtEncrypt.Text
 
         ' If neither option is checked, the control keeps its previous mode.
-        If rdoCompress1.Checked = Source Then                       ' compression mode setup
+        If rdoCompress1.Checked Then                       ' compression mode setup
             AxSigPlus1.SigCompressionMode = 1
-        ElseIf rdoCompress2.Checked = Source Then
+        ElseIf rdoCompress2.Checked Then
             AxSigPlus1.SigCompressionMode = 2
         End If
         SignVars.intCompressionMode = AxSigPlus1.SigCompressionMode
-        If rdoEncrypt1.Checked = Source Then
+        If rdoEncrypt1.Checked Then
             AxSigPlus1.EncryptionMode = 1                 ' encryption mode setup
-        ElseIf rdoEncrypt2.Checked = Source Then
+        ElseIf rdoEncrypt2.Checked Then
             AxSigPlus1.EncryptionMode = 2
         End If
         SignVars.intEncryptionMode = AxSigPlus1.EncryptionMode
