@@ -146,7 +146,7 @@ ErrHandler:
 
     End Sub
 
-    Private Sub txtEncrypt_TextChanged_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtEncrypt.TextChanged
+    Private Sub txtEncrypt_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtEncrypt.TextChanged
         If (txtEncrypt.Text = "") Then
             Me.cmdSigString.Enabled = False
         Else
