@@ -63,7 +63,7 @@ Public Class frmSignDisplay
         End If
         'Load labels with compression and encryption mode data that pertain to the signature data loaded
         lblEncCom.Text = ("CompressionMode=" & CStr(SignVars.intCompressionMode) & _
-            ", EncryptionMode=" & CStr((SignVars.intEncryptionMode)))
+            ", EncryptionMode=" & CStr(SignVars.intEncryptionMode))
         ' A Nothing strEncData concatenates as empty, leaving only the prefix.
         lblEncData.Text = "Encryption Data:" & SignVars.strEncData
 
