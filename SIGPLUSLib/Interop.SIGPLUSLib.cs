@@ -5,14 +5,14 @@ namespace SIGPLUSLib
     
     
     /// <summary>
-    /// Event source interface the control raises through IDispatch. Value 2 means IDispatch-only,
-    /// so each event is matched to its handler by DispId and not by method name or order. The
+    /// Event source interface the control raises through IDispatch only, so each event is
+    /// matched to its handler by DispId and not by method name or order. The
     /// DispIds here must stay equal to those the control fires, or handlers silently stop being
-    /// called. TypeLibType 4096 is the dispatchable flag.
+    /// called.
     /// </summary>
     [System.Runtime.InteropServices.ComImportAttribute()]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(4096)]
-    [System.Runtime.InteropServices.InterfaceTypeAttribute(((short)(2)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
+    [System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
     [System.Runtime.InteropServices.GuidAttribute("69A40DA2-4D42-11D0-86B0-0000C025864A")]
     public interface _DSigPlusEvents
     {
@@ -55,13 +55,13 @@ namespace SIGPLUSLib
     /// <summary>
     /// Main control interface, called late bound through IDispatch::Invoke. Only the DispId
     /// identifies a member, so members can be reordered freely, but a changed DispId calls a
-    /// different method or fails. TypeLibType 4112 is the dispatchable flag plus the hidden flag,
-    /// so the interface is kept out of browsing tools while still being callable.
+    /// different method or fails. The hidden flag keeps the interface out of browsing tools
+    /// while it stays callable.
     /// </summary>
     [System.Runtime.InteropServices.ComImportAttribute()]
     [System.Runtime.InteropServices.GuidAttribute("69A40DA1-4D42-11D0-86B0-0000C025864A")]
-    [System.Runtime.InteropServices.InterfaceTypeAttribute(((short)(2)))]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(4112)]
+    [System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     public interface _DSigPlus
     {
         
