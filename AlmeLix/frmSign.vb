@@ -27,8 +27,8 @@ Public Class frmSign
         ' The layout only grows, never shrinks, when the tablet is taller in proportion than the
         ' control.
         If iHSize > iHeight Then
-            iHeight = AxSigPlus1.Height()
-            iWidth = AxSigPlus1.Width()
+            iHeight = AxSigPlus1.Height
+            iWidth = AxSigPlus1.Width
             ixSize = AxSigPlus1.TabletLogicalXSize
             iySize = AxSigPlus1.TabletLogicalYSize
             iHSize = iWidth * iySize / ixSize
@@ -47,7 +47,7 @@ Public Class frmSign
     End Sub
 
     Private Sub cmdStart_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdStart.Click
-        AxSigPlus1.TabletState() = 1
+        AxSigPlus1.TabletState = 1
     End Sub
 
     Private Sub cmdClear_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdClear.Click
@@ -141,7 +141,7 @@ ErrHandler:
 
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
         AxSigPlus1.ClearTablet()
-        AxSigPlus1.TabletState() = 0
+        AxSigPlus1.TabletState = 0
         End
 
     End Sub
@@ -177,7 +177,7 @@ ErrHandler:
         End If
         SignVars.intEncryptionMode = AxSigPlus1.EncryptionMode
 
-        SignVars.strSignature = AxSigPlus1.SigString() ' Output 2 (string)
+        SignVars.strSignature = AxSigPlus1.SigString ' Output 2 (string)
 
         ' The form is hidden rather than closed because it is the application's main form.
         Me.Hide()
